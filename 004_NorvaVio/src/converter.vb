@@ -1,0 +1,72 @@
+Module converter
+    Public Hex_to_Decvalue As Long
+    Public index As Integer
+    Public Check_PortVal As Long
+    Public converter_value As Int16
+    ''' <summary>
+    ''' Counts UTF-16 code units before the first two-byte zero, at most 50. With no terminator the
+    ''' loop ends at 50, so the buffer needs 100 bytes.
+    ''' </summary>
+    Public Function Bytes_to_Unicode_string_len(bytes() As Byte) As Integer
+        Dim file_length As Integer
+        For file_length = 0 To 49
+            If (bytes(2 * file_length) = 0) And (bytes(2 * file_length + 1) = 0) Then
+                Exit For
+            End If
+        Next
+        Return file_length
+    End Function
+
+    ''' <summary>
+    ''' Digits are read right to left with weights 1, 16, 256 and 4096; "1A3" gives 3 + 160 + 256 =
+    ''' 419. Digits past the fourth are ignored.
+    ''' </summary>
+    Public Function String_to_hex(hex4d As String) As Long
+        Dim MyLen As Integer
+        Dim MyChar As String
+        Dim CharIndex As Integer
+        Dim MyVal As Long
+        Dim Digits2Calculate As Long
+        Dim Dig1 As Long
+
+        MyLen = Len(hex4d)
+        Digits2Calculate = 0
+        For CharIndex = 0 To MyLen - 1
+            MyChar = Mid(hex4d, MyLen - CharIndex, 1)
+            Select Case MyChar
+                Case "0" To "9"
+                    MyVal = CShort(MyChar)
+                Case "A"
+                    MyVal = CShort(10)
+                Case "B"
+                    MyVal = CShort(11)
+                Case "C"
+                    MyVal = CShort(12)
+                Case "D"
+                    MyVal = CShort(13)
+                Case "E"
+                    MyVal = CShort(14)
+                Case "F"
+                    MyVal = CShort(15)
+                Case Else
+                    ' A lowercase letter or any other character returns 0, even after valid
+                    ' digits.
+                    Exit Function
+            End Select
+
+            If CharIndex = 1 Then
+                Digits2Calculate = CShort(Digits2Calculate + (MyVal * 16))
+            ElseIf CharIndex = 2 Then
+                Digits2Calculate = CShort(Digits2Calculate + (MyVal * 256))
+            ElseIf CharIndex = 3 Then
+                Dig1 = MyVal * 4096
+                Dig1 = Digits2Calculate + Dig1
+                Digits2Calculate = Dig1
+            ElseIf CharIndex = 0 Then
+                Digits2Calculate = CShort(MyVal)
+            End If
+        Next
+        String_to_hex = Digits2Calculate
+    End Function
+
+End Module
