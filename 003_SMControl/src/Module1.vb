@@ -57,9 +57,9 @@ Module Module1
                     Exit Function
             End Select
             ' The first digit read sets the value, and each later digit adds its own value times
-            ' 16. Example: "1F" gives 15, then 15 + 1 * 16 = 31.
+            ' 16 to the power of its place. Example: "1F" gives 15, then 15 + 1 * 16 = 31.
             If A > 0 Then
-                hex_value = hex_value + converter_value * (16)
+                hex_value = hex_value + converter_value * (16 ^ A)
             Else
                 hex_value = converter_value
             End If

@@ -16,7 +16,7 @@ Public Class ProxSMBUS
         ' Ports 0xCF8 and 0xCFC are the PCI configuration address and data ports. The address
         ' written sets bit 31 to enable the access and has register offset 0x20 in its low byte.
         Data_Address = 3320
-        Data_Value = -2147419360 '&H80009820
+        Data_Value = -2147419360 '&H8000FB20
         state = SetPortVal(Data_Address, Data_Value, 4)
         delay()
         Data_Address = 3324

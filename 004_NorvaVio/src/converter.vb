@@ -1,3 +1,8 @@
+Imports System.Math
+''' <summary>
+''' Reads up to four uppercase hex digits from the right. For "1A2F": 15 + 2*16 + 10*256 + 1*4096 =
+''' 6703. Digits left of the fourth are ignored, and empty input gives 0.
+''' </summary>
 Module converter
     Public Hex_to_Decvalue As Long
     Public index As Integer
@@ -59,6 +64,8 @@ Module converter
             ElseIf CharIndex = 2 Then
                 Digits2Calculate = CShort(Digits2Calculate + (MyVal * 256))
             ElseIf CharIndex = 3 Then
+                ' Kept in Int64 without CShort because the total can reach 65535, which is
+                ' beyond Int16.
                 Dig1 = MyVal * 4096
                 Dig1 = Digits2Calculate + Dig1
                 Digits2Calculate = Dig1
