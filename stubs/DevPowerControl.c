@@ -1,11 +1,10 @@
 /* Stand-in for DevPowerControl.dll, the board's device power switches (used by DempAPI_Digital).
    Initialize reads the devices from $STUBS_DATA/DevPowerControl.txt, one "<name> <on|off>" a line,
-   and fails when that file is missing; the other calls take a 0-based index into that list. Names
-   stay under 16 characters, the size of the caller's buffer. */
+   and fails when that file is missing; the other calls take a 0-based index into that list. */
 #include <stdint.h>
 #include "stub.h"
 
-static char names[64][16];
+static char names[64][64];
 static int power[64], count;
 
 int DevPowerControl_Initialize(void)
@@ -15,7 +14,7 @@ int DevPowerControl_Initialize(void)
     count = 0;
     if (!f)
         return 0;
-    while (count < 64 && fscanf(f, "%15s %7s", names[count], state) == 2)
+    while (count < 64 && fscanf(f, "%63s %7s", names[count], state) == 2)
         power[count++] = !strcmp(state, "on");
     fclose(f);
     return 1;

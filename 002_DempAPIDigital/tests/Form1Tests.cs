@@ -26,7 +26,7 @@ namespace DempAPI_Digital.Tests
 
         void Initial()
         {
-            File.WriteAllText(Path.Combine(data, "DevPowerControl.txt"), "LAN on\nWLAN off\nCamera on\n");
+            File.WriteAllText(Path.Combine(data, "DevPowerControl.txt"), "LAN on\nWLAN off\nCamera on\nFingerprint_Reader_USB off\n");
             ((Button)Find("btnInitial")).PerformClick();
         }
 
@@ -40,7 +40,7 @@ namespace DempAPI_Digital.Tests
         public void InitialEnablesTheDevicesAndShowsTheirCount()
         {
             Initial();
-            Assert.Equal("Device Index (1~3)", Find("lbIndex").Text);
+            Assert.Equal("Device Index (1~4)", Find("lbIndex").Text);
             Assert.True(Find("groupBox1").Enabled);
             Assert.Equal("Initialized", Find("btnInitial").Text);
             Assert.False(Find("btnInitial").Enabled);
@@ -65,8 +65,10 @@ namespace DempAPI_Digital.Tests
             Assert.Equal("WLAN", Find("lbStatus").Text);
             Assert.Equal("On", Look("1"));
             Assert.Equal("LAN", Find("lbStatus").Text);
+            Assert.Equal("Off", Look("4"));
+            Assert.Equal("Fingerprint_Reader_USB", Find("lbStatus").Text);
             Assert.Equal("NA", Look("x"));
-            Assert.Equal("NA", Look("4"));
+            Assert.Equal("NA", Look("5"));
             Assert.Equal("NA", Look("0"));
         }
 

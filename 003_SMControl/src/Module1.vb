@@ -4,8 +4,8 @@ Module Module1
     ' WinIo port and physical memory access
     'Reference:
     'http://www.codeproject.com/KB/IP/InpOut32_NET.aspx
-    Public Declare Function GetPhysLong Lib "WinIo.dll" ( ByVal PhysAddr As Int64,  ByRef PhysVal As Int64) As Boolean
-    Public Declare Function SetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As Double, ByVal PhysVal As Double) As Boolean
+    Public Declare Function GetPhysLong Lib "WinIo.dll" ( ByVal PhysAddr As IntPtr,  ByRef PhysVal As Int64) As Boolean
+    Public Declare Function SetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As IntPtr, ByVal PhysVal As Integer) As Boolean
     Public Declare Function GetPortVal Lib "WinIo.dll" (ByVal PortAddr As Integer, ByRef PortVal As Integer, ByVal bSize As Byte) As Boolean
     Public Declare Function SetPortVal Lib "WinIo.dll" (ByVal PortAddr As Integer, ByVal PortVal As Integer, ByVal bSize As Byte) As Boolean
     Public Declare Function InitializeWinIo Lib "WinIo.dll" () As Boolean

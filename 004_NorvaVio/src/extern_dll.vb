@@ -43,18 +43,17 @@ Module extern_dll
     Declare Function Leave_SMBUS Lib "SMBUS.dll" () As Boolean
     Declare Function Bus_SetPortVal Lib "SMBUS.dll" (ByVal BwPortAddr As Short, ByVal dwPortVal As Long) As Boolean
     ''' <summary>
-    ''' All three arguments are passed ByVal, so nothing read comes back through dwPortVal or
-    ''' return_value; the caller only gets the Boolean result.
+    ''' The value read is returned through the ByRef dwPortVal argument.
     ''' </summary>
-    Declare Function Bus_GetPortVal Lib "SMBUS.dll" (ByVal wPortAddr As Short, ByVal dwPortVal As Long, ByVal return_value As Long) As Boolean
+    Declare Function Bus_GetPortVal Lib "SMBUS.dll" (ByVal wPortAddr As Short, ByRef dwPortVal As Long, ByVal return_value As Long) As Boolean
     'SMBUS
     Declare Function SMBUS_Initialization Lib "Smbus.dll" (ByVal Decive As Integer) As Boolean
     Declare Function SMBUS_READ Lib "Smbus.dll" (ByVal Index As Integer) As Integer
     Declare Function SMBUS_WRITE Lib "Smbus.dll" (ByVal Index As Integer, ByVal data As Integer) As Boolean
 
     'WinIo
-    Public Declare Function GetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As Long, ByRef PhysVal As Long) As Boolean
-    Declare Function SetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As Double, ByVal PhysVal As Double) As Boolean
+    Public Declare Function GetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As IntPtr, ByRef PhysVal As Long) As Boolean
+    Declare Function SetPhysLong Lib "WinIo.dll" (ByVal PhysAddr As IntPtr, ByVal PhysVal As Integer) As Boolean
     ''' <summary>
     ''' The value read is returned through the ByRef PortVal argument.
     ''' </summary>

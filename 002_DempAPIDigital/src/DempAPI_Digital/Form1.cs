@@ -17,7 +17,7 @@ namespace DempAPI_Digital
 
         private void tbIndex_TextChanged(object sender, EventArgs e)
         {
-            StringBuilder name = new StringBuilder();
+            StringBuilder name = new StringBuilder(256);
             int index;
             if (!Int32.TryParse(tbIndex.Text, out index))
             {
@@ -39,7 +39,7 @@ namespace DempAPI_Digital
 
         private void btnSwitch_Click(object sender, EventArgs e)
         {
-            StringBuilder name = new StringBuilder();
+            StringBuilder name = new StringBuilder(256);
             int index;
             if (!Int32.TryParse(tbIndex.Text, out index))
             {
