@@ -12,7 +12,7 @@ Public Class BatteryClass
     ''' Declare members are implicitly Shared. The Boolean return is marshalled as a 4-byte Windows
     ''' BOOL, and any non-zero value becomes True.
     ''' </summary>
-    Public Declare Function SMBUS_Initialization Lib "SBS_Battery.dll" (ByVal Decive As Integer) As Boolean
+    Public Declare Function SMBUS_Initialization Lib "SBS_Battery.dll" (ByVal Device As Integer) As Boolean
 
     <DllImport("SBS_Battery.dll", EntryPoint:="RemainingCapacityAlarm")>
     Public Shared Function RemainingCapacityAlarm() As UInteger

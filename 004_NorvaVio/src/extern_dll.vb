@@ -47,7 +47,7 @@ Module extern_dll
     ''' </summary>
     Declare Function Bus_GetPortVal Lib "SMBUS.dll" (ByVal wPortAddr As Short, ByRef dwPortVal As Long, ByVal return_value As Long) As Boolean
     'SMBUS
-    Declare Function SMBUS_Initialization Lib "Smbus.dll" (ByVal Decive As Integer) As Boolean
+    Declare Function SMBUS_Initialization Lib "Smbus.dll" (ByVal Device As Integer) As Boolean
     Declare Function SMBUS_READ Lib "Smbus.dll" (ByVal Index As Integer) As Integer
     Declare Function SMBUS_WRITE Lib "Smbus.dll" (ByVal Index As Integer, ByVal data As Integer) As Boolean
 
