@@ -13,13 +13,13 @@ Module converter
     ''' loop ends at 50, so the buffer needs 100 bytes.
     ''' </summary>
     Public Function Bytes_to_Unicode_string_len(bytes() As Byte) As Integer
-        Dim file_length As Integer
-        For file_length = 0 To 49
-            If (bytes(2 * file_length) = 0) And (bytes(2 * file_length + 1) = 0) Then
+        Dim string_len As Integer
+        For string_len = 0 To 49
+            If (bytes(2 * string_len) = 0) And (bytes(2 * string_len + 1) = 0) Then
                 Exit For
             End If
         Next
-        Return file_length
+        Return string_len
     End Function
 
     ''' <summary>
@@ -32,7 +32,6 @@ Module converter
         Dim CharIndex As Integer
         Dim MyVal As Long
         Dim Digits2Calculate As Long
-        Dim Dig1 As Long
 
         MyLen = Len(hex4d)
         Digits2Calculate = 0
@@ -42,17 +41,17 @@ Module converter
                 Case "0" To "9"
                     MyVal = CShort(MyChar)
                 Case "A"
-                    MyVal = CShort(10)
+                    MyVal = 10
                 Case "B"
-                    MyVal = CShort(11)
+                    MyVal = 11
                 Case "C"
-                    MyVal = CShort(12)
+                    MyVal = 12
                 Case "D"
-                    MyVal = CShort(13)
+                    MyVal = 13
                 Case "E"
-                    MyVal = CShort(14)
+                    MyVal = 14
                 Case "F"
-                    MyVal = CShort(15)
+                    MyVal = 15
                 Case Else
                     ' A lowercase letter or any other character returns 0, even after valid
                     ' digits.
@@ -66,11 +65,9 @@ Module converter
             ElseIf CharIndex = 3 Then
                 ' Kept in Int64 without CShort because the total can reach 65535, which is
                 ' beyond Int16.
-                Dig1 = MyVal * 4096
-                Dig1 = Digits2Calculate + Dig1
-                Digits2Calculate = Dig1
+                Digits2Calculate = Digits2Calculate + MyVal * 4096
             ElseIf CharIndex = 0 Then
-                Digits2Calculate = CShort(MyVal)
+                Digits2Calculate = MyVal
             End If
         Next
         String_to_hex = Digits2Calculate
