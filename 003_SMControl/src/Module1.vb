@@ -29,18 +29,18 @@ Module Module1
     ''' returns 0.
     ''' </summary>
     Public Function String_to_hex(ByVal hex4d As String) As Integer
-        Dim A As Integer
-        Dim b As Integer
-        Dim tempa As String
+        Dim place As Integer
+        Dim length As Integer
+        Dim digit As String
         Dim converter_value As Integer
         Dim hex_value As Integer
-        b = Len(hex4d)
+        length = Len(hex4d)
         hex_value = 0
-        For A = 0 To b - 1
-            tempa = Mid(hex4d, b - A, 1)
-            Select Case tempa
+        For place = 0 To length - 1
+            digit = Mid(hex4d, length - place, 1)
+            Select Case digit
                 Case "0" To "9"
-                    converter_value = CShort(tempa)
+                    converter_value = CShort(digit)
                 Case "A"
                     converter_value = 10
                 Case "B"
@@ -58,12 +58,12 @@ Module Module1
             End Select
             ' The first digit read sets the value, and each later digit adds its own value times
             ' 16 to the power of its place. Example: "1F" gives 15, then 15 + 1 * 16 = 31.
-            If A > 0 Then
-                hex_value = hex_value + converter_value * (16 ^ A)
+            If place > 0 Then
+                hex_value = hex_value + converter_value * (16 ^ place)
             Else
                 hex_value = converter_value
             End If
-        Next A
+        Next place
         Return hex_value
     End Function
 

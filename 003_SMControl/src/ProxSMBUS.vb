@@ -40,7 +40,7 @@ Public Class ProxSMBUS
     ' Return :data bytes read
     Public Shared Function SM_Read(ByVal Readtext As String, ByVal Readlimite As String) As Byte()
 
-        Dim i, end_value As Integer
+        Dim end_value As Integer
         Dim state As Boolean
         Dim tempData As Integer
         ' initializing array
@@ -163,9 +163,7 @@ Public Class ProxSMBUS
         state = SetPortVal(BASED_ADDRESS, &H2As, 1)
     End Sub
     Public Shared Function test() As Integer
-        Dim i As Integer
-        i = 10
-        Return i
+        Return 10
     End Function
 
     Public Sub read_0405(ByVal index As Integer)
