@@ -81,7 +81,7 @@ namespace DempAPI_Digital
             this.btnInitial.TabIndex = 19;
             this.btnInitial.Text = "Initial";
             this.btnInitial.UseVisualStyleBackColor = true;
-            this.btnInitial.Click += new System.EventHandler(this.btnInital_Click);
+            this.btnInitial.Click += new System.EventHandler(this.btnInitial_Click);
             // 
             // groupBox1
             // 

@@ -7,7 +7,7 @@ namespace DempAPI_Digital
 {
     public partial class Form1 : Form
     {
-        public bool IsInitializedWinIo;
+        public bool IsInitialized;
         public int WinIoNum;
 
         public Form1()
@@ -63,11 +63,11 @@ namespace DempAPI_Digital
                 tbStatus.Text = "NA";
         }
 
-        private void btnInital_Click(object sender, EventArgs e)
+        private void btnInitial_Click(object sender, EventArgs e)
         {
-            IsInitializedWinIo = DevPowerControl.DevPowerControl_Initialize();
+            IsInitialized = DevPowerControl.DevPowerControl_Initialize();
 
-            if(IsInitializedWinIo)
+            if(IsInitialized)
             {
                 lbIndex.Text = "Device Index (1~" + DevPowerControl.DevPowerControl_GetNum() + ")";
                 // groupBox1 starts disabled, so the index and switch handlers can reach the driver
